@@ -37,7 +37,7 @@ Public Class Form1
 
         ' This relative path is resolved against the current working directory, not the
         ' program's folder.
-        If File.Exists("resources.resx") = True Then
+        If File.Exists("Resources.resx") = True Then
 
             'assign values
             resSet = New ResXResourceSet("Resources.resx")
@@ -141,9 +141,22 @@ Public Class Form1
     End Sub
 
     Private Sub SaveSettings()
+        'one registry value for each section, named after its box
+        Using regKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Script Writer")
+            For Each txtSection As TextBox In {txtIdentifyTheProblem, txtPresentYourBigPromise, txtExplainYourSolution, txtSweetenThePot, txtCallToAction}
+                regKey.SetValue(txtSection.Name, txtSection.Text)
+            Next
+        End Using
     End Sub
 
     Private Sub RestoreSettings()
+        'on the first start there is no key yet, and the sections stay empty
+        Using regKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Script Writer")
+            If regKey Is Nothing Then Return
+            For Each txtSection As TextBox In {txtIdentifyTheProblem, txtPresentYourBigPromise, txtExplainYourSolution, txtSweetenThePot, txtCallToAction}
+                txtSection.Text = regKey.GetValue(txtSection.Name, "")
+            Next
+        End Using
     End Sub
 
     Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click
