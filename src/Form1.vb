@@ -140,10 +140,14 @@ Public Class Form1
 
     End Sub
 
+    'the five sections, each kept in the registry under its box's name
+    Private Function SectionBoxes() As TextBox()
+        Return {txtIdentifyTheProblem, txtPresentYourBigPromise, txtExplainYourSolution, txtSweetenThePot, txtCallToAction}
+    End Function
+
     Private Sub SaveSettings()
-        'one registry value for each section, named after its box
         Using regKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Script Writer")
-            For Each txtSection As TextBox In {txtIdentifyTheProblem, txtPresentYourBigPromise, txtExplainYourSolution, txtSweetenThePot, txtCallToAction}
+            For Each txtSection In SectionBoxes()
                 regKey.SetValue(txtSection.Name, txtSection.Text)
             Next
         End Using
@@ -153,7 +157,7 @@ Public Class Form1
         'on the first start there is no key yet, and the sections stay empty
         Using regKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Script Writer")
             If regKey Is Nothing Then Return
-            For Each txtSection As TextBox In {txtIdentifyTheProblem, txtPresentYourBigPromise, txtExplainYourSolution, txtSweetenThePot, txtCallToAction}
+            For Each txtSection In SectionBoxes()
                 txtSection.Text = regKey.GetValue(txtSection.Name, "")
             Next
         End Using
