@@ -35,12 +35,11 @@ Public Class Form1
         Dim boolInsertBottomAd, boolInsertLeftAd, boolInsertRightAd As Boolean
         Dim resSet As ResXResourceSet
 
-        ' This relative path is resolved against the current working directory, not the
-        ' program's folder.
-        If File.Exists("Resources.resx") = True Then
+        ' The settings file is read from the program's folder, whatever the working directory.
+        If File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources.resx")) = True Then
 
             'assign values
-            resSet = New ResXResourceSet("Resources.resx")
+            resSet = New ResXResourceSet(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources.resx"))
             strName = resSet.GetString("txtName")
             strCompanyName = resSet.GetString("txtCompanyName")
             ' GetObject returns Object. A missing key gives Nothing, which converts to False,

@@ -7,19 +7,10 @@ Public Class Form1Tests
 
     Private Shared ReadOnly strTestFolder As String = AppDomain.CurrentDomain.BaseDirectory
 
-    ' Shows a Form1 started in the given working folder, as the program starts it.
-    Private Shared Function ShowForm1(strWorkingFolder As String) As Form1
-        Directory.SetCurrentDirectory(strWorkingFolder)
-        Dim frm As New Form1
-        frm.Show()
-        Return frm
-    End Function
-
-    ' A new working folder whose Resources.resx shows the named banners; the other flags are left out.
-    Private Shared Function SettingsFolder(ParamArray strShownBanners() As String) As String
-        Dim strFolder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(strFolder)
-        Using resWriter As New ResXResourceWriter(Path.Combine(strFolder, "Resources.resx"))
+    ' Writes the program's Resources.resx, showing the named banners (the other flags are left
+    ' out), and shows a Form1 as the program starts it.
+    Private Shared Function ShowForm1(ParamArray strShownBanners() As String) As Form1
+        Using resWriter As New ResXResourceWriter(Path.Combine(strTestFolder, "Resources.resx"))
             resWriter.AddResource("txtName", "Test Writer")
             resWriter.AddResource("txtCompanyName", "Test Company")
             For Each strFlag In strShownBanners
@@ -32,12 +23,20 @@ Public Class Form1Tests
                 resWriter.AddResource(strImage, New Bitmap(8, 8))
             Next
         End Using
-        Return strFolder
+        Dim frm As New Form1
+        frm.Show()
+        Return frm
     End Function
 
-    ' Runs ChildProgram with mono in the given working folder, and returns its exit code and output.
-    Private Shared Function RunChild(strWorkingFolder As String, ParamArray strArgs() As String) As Tuple(Of Integer, String)
-        Dim startInfo As New ProcessStartInfo("mono", """" & Path.Combine(strTestFolder, "ScriptWriter.Tests.exe") & """ " & String.Join(" ", strArgs.Select(Function(s) """" & s & """"))) With {
+    ' A new, empty folder.
+    Private Shared Function NewFolder() As String
+        Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+    End Function
+
+    ' Runs ChildProgram with mono from the program's folder in the working folder, and returns its
+    ' exit code and output.
+    Private Shared Function RunChild(strProgramFolder As String, strWorkingFolder As String, ParamArray strArgs() As String) As Tuple(Of Integer, String)
+        Dim startInfo As New ProcessStartInfo("mono", """" & Path.Combine(strProgramFolder, "ScriptWriter.Tests.exe") & """ " & String.Join(" ", strArgs.Select(Function(s) """" & s & """"))) With {
             .WorkingDirectory = strWorkingFolder, .UseShellExecute = False, .RedirectStandardOutput = True}
         Using child = Process.Start(startInfo)
             Dim strOutput = child.StandardOutput.ReadToEnd()
@@ -48,7 +47,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub StartReadsTheSettingsAndExtractsTheExample()
-        Dim frm = ShowForm1(SettingsFolder())
+        Dim frm = ShowForm1()
 
         Assert.Equal("Test Writer", frm.Text)
         'the Example menu opens this file
@@ -59,10 +58,13 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub MissingSettingsFileSaysSoAndEndsTheProgram()
-        Dim strEmptyFolder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(strEmptyFolder)
+        'the program without its Resources.resx, started in a working folder that has one
+        Dim strProgramFolder = NewFolder()
+        For Each strFile In Directory.GetFiles(strTestFolder).Where(Function(s) Path.GetFileName(s) <> "Resources.resx")
+            File.Copy(strFile, Path.Combine(strProgramFolder, Path.GetFileName(strFile)))
+        Next
 
-        Dim result = RunChild(strEmptyFolder)
+        Dim result = RunChild(strProgramFolder, strTestFolder)
 
         Assert.Equal(0, result.Item1)
         Assert.Contains("dialog: Error", result.Item2)
@@ -72,7 +74,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub BannersFollowTheirFlags()
         'right banner only: moved beside the panel, and the window sized round both
-        Dim frm = ShowForm1(SettingsFolder("chkInsertRightAd"))
+        Dim frm = ShowForm1("chkInsertRightAd")
         Assert.False(frm.picBottomAd.Visible)
         Assert.False(frm.picLeftAd.Visible)
         Assert.True(frm.picRightAd.Visible)
@@ -82,7 +84,7 @@ Public Class Form1Tests
         Assert.Equal(frm.pnlMain.Width + 15 + frm.picRightAd.Width + 15 + 10, frm.Width)
 
         'no flag in the settings file: no banner, and the window just holds the panel
-        frm = ShowForm1(SettingsFolder())
+        frm = ShowForm1()
         Assert.False(frm.picBottomAd.Visible Or frm.picLeftAd.Visible Or frm.picRightAd.Visible)
         Assert.Equal(30, frm.pnlMain.Top)
         Assert.Equal(frm.pnlMain.Width, frm.Width)
@@ -91,7 +93,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub EachBannerLinksToItsOwnAddress()
-        Dim frm = ShowForm1(SettingsFolder("chkInsertBottomAd", "chkInsertLeftAd", "chkInsertRightAd"))
+        Dim frm = ShowForm1("chkInsertBottomAd", "chkInsertLeftAd", "chkInsertRightAd")
 
         'what each banner's click hands to the desktop
         Dim linkOf = Function(strField As String) GetType(Form1).GetField(strField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
@@ -102,7 +104,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub GenerateJoinsTheFiveSections()
-        Dim frm = ShowForm1(strTestFolder)
+        Dim frm = ShowForm1()
         Dim generated = Function(strSections() As String) As String
                             frm.txtIdentifyTheProblem.Text = strSections(0)
                             frm.txtPresentYourBigPromise.Text = strSections(1)
@@ -124,7 +126,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub AboutShowsTheSoftwareAndCompanyNames()
-        Dim frm = ShowForm1(SettingsFolder())
+        Dim frm = ShowForm1()
         Dim strShown As String = Nothing
         Dim tmrAbout As New Timer With {.Interval = 200}
         AddHandler tmrAbout.Tick, Sub()
@@ -145,10 +147,11 @@ Public Class Form1Tests
     Public Sub ExitSavesTheSectionsForTheNextStart()
         Dim strSections() As String = {"Problem " & Guid.NewGuid().ToString(), "Promise", "Solution" & vbCrLf & "in two lines", "Pot", "Call"}
 
-        Dim result = RunChild(strTestFolder, strSections)
+        'started from another working folder, as from a shortcut
+        Dim result = RunChild(strTestFolder, NewFolder(), strSections)
         Assert.Equal(0, result.Item1)
 
-        Dim frm = ShowForm1(strTestFolder)
+        Dim frm = ShowForm1()
         Assert.Equal(strSections, {frm.txtIdentifyTheProblem.Text, frm.txtPresentYourBigPromise.Text, frm.txtExplainYourSolution.Text, frm.txtSweetenThePot.Text, frm.txtCallToAction.Text})
     End Sub
 
