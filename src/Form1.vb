@@ -36,10 +36,11 @@ Public Class Form1
         Dim resSet As ResXResourceSet
 
         ' The settings file is read from the program's folder, whatever the working directory.
-        If File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources.resx")) = True Then
+        Dim strResxFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources.resx")
+        If File.Exists(strResxFile) = True Then
 
             'assign values
-            resSet = New ResXResourceSet(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources.resx"))
+            resSet = New ResXResourceSet(strResxFile)
             strName = resSet.GetString("txtName")
             strCompanyName = resSet.GetString("txtCompanyName")
             ' GetObject returns Object. A missing key gives Nothing, which converts to False,
