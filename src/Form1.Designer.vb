@@ -23,9 +23,9 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
-        Me.btnCalculate = New System.Windows.Forms.Button()
+        Me.btnGenerate = New System.Windows.Forms.Button()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
-        Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -54,21 +54,21 @@ Partial Class Form1
         Me.pnlMain.SuspendLayout()
         Me.SuspendLayout()
         '
-        'btnCalculate
+        'btnGenerate
         '
-        Me.btnCalculate.BackColor = System.Drawing.Color.LightGreen
-        Me.btnCalculate.Font = New System.Drawing.Font("Arial", 11.25!)
-        Me.btnCalculate.Location = New System.Drawing.Point(300, 455)
-        Me.btnCalculate.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.btnCalculate.Name = "btnCalculate"
-        Me.btnCalculate.Size = New System.Drawing.Size(133, 36)
-        Me.btnCalculate.TabIndex = 5
-        Me.btnCalculate.Text = "GENERATE"
-        Me.btnCalculate.UseVisualStyleBackColor = False
+        Me.btnGenerate.BackColor = System.Drawing.Color.LightGreen
+        Me.btnGenerate.Font = New System.Drawing.Font("Arial", 11.25!)
+        Me.btnGenerate.Location = New System.Drawing.Point(300, 455)
+        Me.btnGenerate.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.btnGenerate.Name = "btnGenerate"
+        Me.btnGenerate.Size = New System.Drawing.Size(133, 36)
+        Me.btnGenerate.TabIndex = 5
+        Me.btnGenerate.Text = "GENERATE"
+        Me.btnGenerate.UseVisualStyleBackColor = False
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OptionsToolStripMenuItem, Me.HelpToolStripMenuItem, Me.ExampleToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem, Me.ExampleToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Padding = New System.Windows.Forms.Padding(7, 2, 0, 2)
@@ -76,12 +76,12 @@ Partial Class Form1
         Me.MenuStrip1.TabIndex = 0
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'OptionsToolStripMenuItem
+        'FileToolStripMenuItem
         '
-        Me.OptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitToolStripMenuItem})
-        Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
-        Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
-        Me.OptionsToolStripMenuItem.Text = "File"
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
+        Me.FileToolStripMenuItem.Text = "File"
         '
         'ExitToolStripMenuItem
         '
@@ -148,7 +148,7 @@ Partial Class Form1
         Me.pnlMain.Controls.Add(Me.Label1)
         Me.pnlMain.Controls.Add(Me.txtIdentifyTheProblem)
         Me.pnlMain.Controls.Add(Me.Label4)
-        Me.pnlMain.Controls.Add(Me.btnCalculate)
+        Me.pnlMain.Controls.Add(Me.btnGenerate)
         Me.pnlMain.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.pnlMain.Location = New System.Drawing.Point(181, 34)
         Me.pnlMain.Name = "pnlMain"
@@ -280,9 +280,9 @@ Partial Class Form1
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents btnCalculate As System.Windows.Forms.Button
+    Friend WithEvents btnGenerate As System.Windows.Forms.Button
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog

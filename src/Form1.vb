@@ -163,7 +163,7 @@ Public Class Form1
         End Using
     End Sub
 
-    Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click
+    Private Sub btnGenerate_Click(sender As Object, e As EventArgs) Handles btnGenerate.Click
         Dim frmDisplayScriptItem As New frmDisplayScript
         ' Each section is trimmed and followed by a blank line, so a section with trailing
         ' line breaks cannot add extra blank lines of its own.

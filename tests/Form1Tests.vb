@@ -111,7 +111,7 @@ Public Class Form1Tests
                             frm.txtExplainYourSolution.Text = strSections(2)
                             frm.txtSweetenThePot.Text = strSections(3)
                             frm.txtCallToAction.Text = strSections(4)
-                            frm.btnCalculate.PerformClick()
+                            frm.btnGenerate.PerformClick()
                             Dim frmScript = Application.OpenForms.OfType(Of frmDisplayScript).Last()
                             frmScript.Hide()
                             Return frmScript.txtScript.Text
